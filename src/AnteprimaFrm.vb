@@ -58,7 +58,7 @@ Public Class AnteprimaFrm
 
         ' IMPOSTA DIMENSIONI 2 IMMAGINE
         PicGrafico.Width = Me.Width - 20
-        PicGrafico.Height = Me.Height - 110
+        PicGrafico.Height = Me.ClientSize.Height - PicGrafico.Top
 
         ' IMPOSTO RADIOBUTTON 1
         MBtn.Checked = True
@@ -72,7 +72,7 @@ Public Class AnteprimaFrm
 
         ' IMPOSTA DIMENSIONI IMMAGINE
         PicGrafico.Width = Me.Width - 20
-        PicGrafico.Height = Me.Height - 90
+        PicGrafico.Height = Me.ClientSize.Height - PicGrafico.Top
 
         ' AGGIORNA PICTUREBOX1
         AggiornaImmagine()

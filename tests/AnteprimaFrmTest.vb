@@ -18,6 +18,7 @@ Public Class AnteprimaFrmTest
             Assert.Equal({0.0F, 2.0F, -3.0F}, yPun)
             Assert.Equal("Condizione di carico 1", Frm.NumDiagrLbl.Text)
             Assert.Equal("Diagramma del momento flettente", Frm.TipoDiagrLbl.Text)
+            Assert.Equal(Frm.ClientSize.Height, Frm.PicGrafico.Bottom)
         End Using
     End Sub
 
@@ -52,7 +53,8 @@ Public Class AnteprimaFrmTest
     Public Sub ImmagineSegueLeDimensioniDelForm()
         Using Frm As AnteprimaFrm = ApriForm()
             Frm.Size = New Size(600, 500)
-            Assert.Equal(New Size(Frm.Width - 20, Frm.Height - 90), Frm.PicGrafico.Size)
+            Assert.Equal(Frm.Width - 20, Frm.PicGrafico.Width)
+            Assert.Equal(Frm.ClientSize.Height, Frm.PicGrafico.Bottom)
         End Using
     End Sub
 
