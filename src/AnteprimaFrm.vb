@@ -30,8 +30,8 @@ Public Class AnteprimaFrm
         ' IMPOSTA LIMITI SCALA E VALORI
         nPun = Trave.nPun
         ' The loop is inclusive, so nPun + 1 points are read.
-        For IJump As Integer = 0 To nPun
-            xPun(IJump) = Trave.Z(IJump) * 1000
+        For i As Integer = 0 To nPun
+            xPun(i) = Trave.Z(i) * 1000
         Next
 
         Xmin = Grafica.Min1(0, nPun, xPun)
